@@ -136,6 +136,7 @@ Partial Class Form1
         '
         'ProfileEditorToolStripMenuItem
         '
+        Me.ProfileEditorToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ProfileEditorToolStripMenuItem1, Me.ProfileEditorHelpToolStripMenuItem})
         Me.ProfileEditorToolStripMenuItem.Name = "ProfileEditorToolStripMenuItem"
         Me.ProfileEditorToolStripMenuItem.Size = New System.Drawing.Size(87, 20)
         Me.ProfileEditorToolStripMenuItem.Text = "Profile Editor"
@@ -415,7 +416,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EffectsToolStripMenuItem, Me.HelpToolStripMenuItem, Me.AboutToolStripMenuItem, Me.LicenseToolStripMenuItem, Me.RegisterToolStripMenuItem, Me.BuyToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EffectsToolStripMenuItem, Me.ProfileEditorToolStripMenuItem, Me.HelpToolStripMenuItem, Me.AboutToolStripMenuItem, Me.LicenseToolStripMenuItem, Me.RegisterToolStripMenuItem, Me.BuyToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1038, 24)

@@ -1,0 +1,7 @@
+Public Class License
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Close()
+    End Sub
+
+End Class
