@@ -1,7 +1,7 @@
 Public Class Form1
     ''' <summary>
     ''' Length of the loaded clip, used as the end time of the video, audio and both effects. It
-    ''' stays 0 until a clip is opened and is reset to 0 when the open dialog is cancelled.
+    ''' stays 0 until a clip is opened and is kept when the open dialog is cancelled.
     ''' </summary>
     Dim iDur As Double
     ''' <summary>
@@ -528,7 +528,6 @@ jmp:
             _file = True
             Effect()
 
-        Else : iDur = 0
         End If
     End Sub
 
@@ -543,17 +542,22 @@ jmp:
             openEFX = True
             ' Read the file we are opening '
             Dim reader As New IO.StreamReader(OpenFileDialog2.FileName, True)
-            ' Place line one in the Openning textbox
-            txtHS1Value.Text = reader.ReadLine
-            ' Each assignment goes through the box's TextChanged clamping and moves its slider.
-            TextBox4.Text = reader.ReadLine
-            TextBox5.Text = reader.ReadLine
-            TextBox6.Text = reader.ReadLine
-            ' The line is converted implicitly to Integer. It is read last, so the four values
-            ' above are already in place when the filter handler runs.
-            cboFilter.SelectedIndex = reader.ReadLine
-            ' Close the file stream '
-            reader.Close()
+            Try
+                ' Place line one in the Openning textbox
+                txtHS1Value.Text = reader.ReadLine
+                ' Each assignment goes through the box's TextChanged clamping and moves its slider.
+                TextBox4.Text = reader.ReadLine
+                TextBox5.Text = reader.ReadLine
+                TextBox6.Text = reader.ReadLine
+                ' The line is converted implicitly to Integer. It is read last, so the four values
+                ' above are already in place when the filter handler runs.
+                cboFilter.SelectedIndex = reader.ReadLine
+            Finally
+                ' Close the file stream '
+                reader.Close()
+                ' The filter handler clears this, but it does not run for an unchanged or invalid index.
+                openEFX = False
+            End Try
         End If
     End Sub
 

@@ -240,14 +240,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ClipLengthFallsBackToOneAndACancelledOpenEmptiesIt()
+    Public Sub ClipLengthFallsBackToOneAndACancelledOpenKeepsIt()
         Run(Sub(form)
                 Dim unreadable As String = IO.Path.Combine(work, "not-a-clip.txt")
                 IO.File.WriteAllText(unreadable, "text")
                 OpenClip(form, unreadable)
                 Assert.Contains("Video: " & unreadable & ", 0 - 1 s", form.AxVideoEdit1.Text)
                 OpenClip(form, Nothing)
-                Assert.Equal("Timeline empty, cannot processed", MessageOf(Sub() form.btnstart.PerformClick()))
+                Assert.Null(MessageOf(Sub() form.btnstart.PerformClick()))
+                Assert.Contains("Video: " & unreadable & ", 0 - 1 s", form.AxVideoEdit1.Text)
             End Sub)
     End Sub
 End Class
