@@ -51,7 +51,6 @@ Public Class Form1
     ''' </summary>
     Private Sub Effect()
 
-        Dim val1, val4, val5, val6 As Integer
         AxVideoEdit1.InitControl()
 
         If OpenFileDialog1.FileName <> "" Then
@@ -63,18 +62,14 @@ Public Class Form1
             MsgBox("Timeline empty, cannot processed", MsgBoxStyle.Exclamation, "Cartoon Effect Creator")
             Exit Sub
         Else
-            val1 = HScrollBar1.Value
             ' The posterize level comes from the Colors slider and is passed as a string, covering
             ' the whole clip.
-            AxVideoEdit1.AddEffect(VIDEOEDITLib.MYEFFECT.MYEFFECT_POSTERIZATION, 0, iDur, "Posterize", val1.ToString, 0, 0) 'Effect 1
+            AxVideoEdit1.AddEffect(VIDEOEDITLib.MYEFFECT.MYEFFECT_POSTERIZATION, 0, iDur, "Posterize", HScrollBar1.Value.ToString, 0, 0) 'Effect 1
 
-            val4 = HScrollBar4.Value
-            val5 = HScrollBar5.Value
-            val6 = HScrollBar6.Value
             ' The artistic filter is identified only by its position in cboFilter.Items.
             ' Reordering that list changes which filter each name selects and also changes the
             ' meaning of saved .efx files.
-            AxVideoEdit1.AddEffect(VIDEOEDITLib.MYEFFECT.MYEFFECT_ARTISTIC, 0, iDur, cboFilter.SelectedIndex.ToString, val4.ToString, val5.ToString, val6.ToString)
+            AxVideoEdit1.AddEffect(VIDEOEDITLib.MYEFFECT.MYEFFECT_ARTISTIC, 0, iDur, cboFilter.SelectedIndex.ToString, HScrollBar4.Value.ToString, HScrollBar5.Value.ToString, HScrollBar6.Value.ToString)
 
             AxVideoEdit1.Preview()
         End If
@@ -141,9 +136,8 @@ Public Class Form1
     ''' below run.
     ''' </summary>
     Private Sub txtHS1Value_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHS1Value.TextChanged
-        Dim validate As String = txtHS1Value.Text
         Dim i As Integer = 0
-        If Integer.TryParse(validate, i) = False Then
+        If Integer.TryParse(txtHS1Value.Text, i) = False Then
             txtHS1Value.Text = 0
         End If
         ' 255 is the highest value the slider can reach by dragging. Maximum minus the default
@@ -164,10 +158,9 @@ Public Class Form1
     ''' Same checks as the Colors box, but with a ceiling of 100. Values below 1 become 0.
     ''' </summary>
     Private Sub TextBox4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox4.TextChanged
-        Dim validate As String = TextBox4.Text
         Dim i As Integer = 0
-        If Integer.TryParse(validate, i) = False Then
-        TextBox4.Text = 0
+        If Integer.TryParse(TextBox4.Text, i) = False Then
+            TextBox4.Text = 0
         End If
         ' 100 is the draggable top of a slider whose Maximum is 109: 109 - 10 + 1 = 100.
         If TextBox4.Text > 100 Then
@@ -185,9 +178,8 @@ Public Class Form1
     ''' Same clamping as TextBox4, from 0 to 100.
     ''' </summary>
     Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
-        Dim validate As String = TextBox5.Text
         Dim i As Integer = 0
-        If Integer.TryParse(validate, i) = False Then
+        If Integer.TryParse(TextBox5.Text, i) = False Then
             TextBox5.Text = 0
         End If
         If TextBox5.Text > 100 Then
@@ -205,9 +197,8 @@ Public Class Form1
     ''' Same clamping as TextBox4, from 0 to 100.
     ''' </summary>
     Private Sub TextBox6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox6.TextChanged
-        Dim validate As String = TextBox6.Text
         Dim i As Integer = 0
-        If Integer.TryParse(validate, i) = False Then
+        If Integer.TryParse(TextBox6.Text, i) = False Then
             TextBox6.Text = 0
         End If
         If TextBox6.Text > 100 Then
@@ -520,8 +511,6 @@ jmp:
             iDur = AxVideoEdit1.GetFileDuration(OpenFileDialog1.FileName)
             If iDur = 0 Then
                 iDur = 1
-            Else
-                iDur = iDur
             End If
             ' This must be set before Effect runs, so that later filter changes also refresh the
             ' preview.
