@@ -12,7 +12,7 @@ Public Class Form1
     ''' True once a clip has been opened. From then on, a filter change re-runs Effect so the
     ''' preview follows the combo box.
     ''' </summary>
-    Dim _file As Boolean
+    Dim clipOpened As Boolean
     ''' <summary>
     ''' Set just before a preset's filter index is assigned. This makes the next
     ''' SelectedIndexChanged skip the per-filter defaults, which would otherwise overwrite the
@@ -22,7 +22,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Each SelectedIndex assignment below raises SelectedIndexChanged, which loads that filter's
-    ''' default sliders. _file is still False here, so no preview runs. The form starts on filter 29
+    ''' default sliders. clipOpened is still False here, so no preview runs. The form starts on filter 29
     ''' with its defaults.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -42,7 +42,7 @@ Public Class Form1
             Text = "Cartoon Effect Creator -- Trial Version"
         End If
         cboFilter.SelectedIndex = 29
-        _file = False
+        clipOpened = False
     End Sub
 
     ''' <summary>
@@ -465,7 +465,7 @@ Public Class Form1
         End If
 ' Both paths end here. The preview is rebuilt only once a clip has been opened.
 jmp:
-        If _file = True Then Effect()
+        If clipOpened = True Then Effect()
     End Sub
 
     ''' <summary>
@@ -514,7 +514,7 @@ jmp:
             End If
             ' This must be set before Effect runs, so that later filter changes also refresh the
             ' preview.
-            _file = True
+            clipOpened = True
             Effect()
 
         End If
