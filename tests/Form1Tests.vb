@@ -232,7 +232,7 @@ Public Class Form1Tests
                 Dim menu = form.MenuStrip1.Items.OfType(Of ToolStripMenuItem)().First(Function(m) m.Text = "Profile Editor")
                 menu.DropDownItems.OfType(Of ToolStripMenuItem)().First(Function(m) m.Text = "Profile Editor").PerformClick()
                 For wait As Integer = 1 To 50
-                    If IO.File.Exists(editor & ".log") Then Exit For
+                    If IO.File.Exists(editor & ".log") AndAlso New IO.FileInfo(editor & ".log").Length > 0 Then Exit For
                     Threading.Thread.Sleep(100)
                 Next
                 Assert.Contains("started", IO.File.ReadAllText(editor & ".log"))
